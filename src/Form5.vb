@@ -3,13 +3,15 @@ Imports System.Drawing
 
 Public Class Form5
 
+    Private res As Resources.ResourceManager
+
     Private Sub Form5_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        ' Button1 and Button2 read res, so it must be assigned before either runs, even when
+        ' Form6 has no rows.
+        res = New Resources.ResourceManager("WindowsApplication1.Form5", Me.GetType().Assembly)
         If Form6.DataGridView1.RowCount < 1 Then
             Exit Sub
         End If
-        ' Button1 and Button2 read res, so it must be assigned before either runs. When Form6 has
-        ' no rows, Load returns before this line.
-        res = New Resources.ResourceManager("WindowsApplication1.Form5", Me.GetType().Assembly)
         ' Load starts on the radar chart. The handler never reads sender, so passing Button1 has
         ' no effect.
         Call Button2_Click(Button1, EventArgs.Empty)
