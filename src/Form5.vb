@@ -175,8 +175,9 @@ Public Class Form5
         ' 在程式開始時清除所有的Series和ChartArea
         Chart1.Series.Clear()
         Chart1.ChartAreas.Clear()
-        ' Legends are not cleared here. If a chart with a legend was shown before, that legend now
-        ' lists one entry per scenario series.
+        ' Legends are not cleared here: a legend left from before lists one entry per scenario
+        ' series. Button1 removes them all, so one is added when none is left.
+        If Chart1.Legends.Count = 0 Then Chart1.Legends.Add(New DataVisualization.Charting.Legend)
         Chart1.Palette = ChartColorPalette.BrightPastel
 
         ' 設定ChartArea
@@ -203,8 +204,9 @@ Public Class Form5
                     ' throwing.
                     If Single.TryParse(valuenow.ToString(), pointValue) Then
                         pointValue = Math.Round(pointValue, 3)
-                        ' Series names must be unique in a chart. Two rows with the same scenario
-                        ' name in column 0 would make Add fail.
+                        ' Series names must be unique in a chart, so a scenario name that a row
+                        ' above already used gets the row's number after it.
+                        If Chart1.Series.FindByName(categoryName) IsNot Nothing Then categoryName &= " (" & (i + 1) & ")"
                         Dim s As New Series(categoryName)
                         With s
                             .ChartType = SeriesChartType.Bar

@@ -45,10 +45,14 @@ Public Class Form5Tests
 
     <Fact>
     Public Sub Button3DrawsASeriesPerScenarioAndSkipsARowWithNoNumber()
-        Fill(RowA, RowB.Replace("0.5902", "n/a"))
+        Fill(RowA, RowB)
         Using form As New Form5
             form.Show()
+            ' Button1 removes every legend; Button3 still needs one for its per-scenario entries.
+            form.Button1.PerformClick()
+            Fill(RowA, RowB.Replace("0.5902", "n/a"))
             form.Button3.PerformClick()
+            Assert.Single(form.Chart1.Legends)
             Dim s = Assert.Single(form.Chart1.Series)
             Assert.Equal("情境A", s.Name)
             Assert.Equal(0.538, Assert.Single(s.Points).YValues(0), 5)

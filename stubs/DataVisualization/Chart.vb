@@ -48,7 +48,15 @@ Public Class ChartNamedElementCollection(Of T As ChartNamedElement)
         End Get
     End Property
 
+    Public Function FindByName(name As String) As T
+        Return Me.FirstOrDefault(Function(element) element.Name = name)
+    End Function
+
+    ' Names are unique in a chart, as in the real control; an unnamed element is not checked.
     Protected Overrides Sub InsertItem(index As Integer, item As T)
+        If item.Name <> "" AndAlso FindByName(item.Name) IsNot Nothing Then
+            Throw New ArgumentException("An element named '" & item.Name & "' already exists.")
+        End If
         MyBase.InsertItem(index, item)
         owner.Invalidate()
     End Sub
